@@ -2,18 +2,13 @@ Public Class hosts_hosttabs
     Inherits System.Web.UI.Page
     Implements System.Web.SessionState.IRequiresSessionState
 
-    Protected WithEvents litHead As Global.System.Web.UI.WebControls.Literal
     Protected WithEvents RadCodeBlock1 As Global.Telerik.Web.UI.RadCodeBlock
-    Protected WithEvents Head1 As Global.System.Web.UI.HtmlControls.HtmlHead
     Protected WithEvents RadScriptManager1 As Global.Telerik.Web.UI.RadScriptManager
     Protected WithEvents RadAjaxManager1 As Global.Telerik.Web.UI.RadAjaxManager
     Protected WithEvents RadTabStrip1 As Global.Telerik.Web.UI.RadTabStrip
     Protected WithEvents RadPageView0 As Global.Telerik.Web.UI.RadPageView
     Protected WithEvents RadMultiPage1 As Global.Telerik.Web.UI.RadMultiPage
     Protected WithEvents MainPanel As Global.Telerik.Web.UI.RadAjaxPanel
-    Protected WithEvents outerPageContainer As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-    Protected WithEvents NotificationID As Global.System.Web.UI.WebControls.TextBox
-    Protected WithEvents form1 As Global.System.Web.UI.HtmlControls.HtmlForm
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 

@@ -1,8 +1,7 @@
 Option Strict On
 Option Explicit On
 
-Namespace ASP
-Partial Public Class hosts_hosttabs_aspx
+Partial Public Class hosts_hosttabs
 
     '''<summary>
     '''Head1 control.
@@ -49,4 +48,3 @@ Partial Public Class hosts_hosttabs_aspx
     '''</remarks>
     Protected WithEvents form1 As Global.System.Web.UI.HtmlControls.HtmlForm
 End Class
-End Namespace
