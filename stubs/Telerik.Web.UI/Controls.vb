@@ -1,8 +1,11 @@
 ' Stand-in for Telerik UI for ASP.NET AJAX, which no registry here serves: only the members the hosts
 ' tabs page calls, rendering the markup that the page's own styles and script expect.
+Imports System.Collections.Generic
 Imports System.Collections.ObjectModel
 Imports System.Web.UI
 Imports System.Web.UI.WebControls
+
+<Assembly: WebResource("Telerik.Web.UI.Controls.js", "text/javascript")>
 
 Public Enum RenderMode
     Lightweight
@@ -51,8 +54,38 @@ Public Class RadTabCollection
     Inherits Collection(Of RadTab)
 End Class
 
-Public Class RadTabStrip
+''' <summary>
+''' A div that the page's script manager makes a client control of the same name, from Controls.js.
+''' </summary>
+Public MustInherit Class ScriptWebControl
     Inherits WebControl
+    Implements IScriptControl
+
+    Protected Sub New()
+        MyBase.New(HtmlTextWriterTag.Div)
+    End Sub
+
+    Protected Overrides Sub OnPreRender(ByVal e As EventArgs)
+        MyBase.OnPreRender(e)
+        ScriptManager.GetCurrent(Page).RegisterScriptControl(Me)
+    End Sub
+
+    Protected Overrides Sub Render(ByVal writer As HtmlTextWriter)
+        MyBase.Render(writer)
+        ScriptManager.GetCurrent(Page).RegisterScriptDescriptors(Me)
+    End Sub
+
+    Protected Overridable Function GetScriptDescriptors() As IEnumerable(Of ScriptDescriptor) Implements IScriptControl.GetScriptDescriptors
+        Return {New ScriptControlDescriptor("Telerik.Web.UI." & [GetType]().Name, ClientID)}
+    End Function
+
+    Protected Function GetScriptReferences() As IEnumerable(Of ScriptReference) Implements IScriptControl.GetScriptReferences
+        Return {New ScriptReference("Telerik.Web.UI.Controls.js", "Telerik.Web.UI")}
+    End Function
+End Class
+
+Public Class RadTabStrip
+    Inherits ScriptWebControl
 
     Public Property RenderMode As RenderMode
     Public Property ScrollChildren As Boolean
@@ -64,9 +97,12 @@ Public Class RadTabStrip
     Public Property AutoPostBack As Boolean
     Public ReadOnly Property Tabs As New RadTabCollection()
 
-    Public Sub New()
-        MyBase.New(HtmlTextWriterTag.Div)
-    End Sub
+    Protected Overrides Function GetScriptDescriptors() As IEnumerable(Of ScriptDescriptor)
+        Dim descriptor As New ScriptControlDescriptor("Telerik.Web.UI.RadTabStrip", ClientID)
+        descriptor.AddProperty("multiPageID", NamingContainer.FindControl(MultiPageID).ClientID)
+        descriptor.AddProperty("onClientLoad", OnClientLoad)
+        Return {descriptor}
+    End Function
 
     Protected Overrides Sub AddAttributesToRender(ByVal writer As HtmlTextWriter)
         CssClass = "RadTabStrip RadTabStrip_" & Skin & " RadTabStripTop_" & Skin
@@ -108,13 +144,9 @@ Public Class RadPageView
 End Class
 
 Public Class RadMultiPage
-    Inherits WebControl
+    Inherits ScriptWebControl
 
     Public Property SelectedIndex As Integer
-
-    Public Sub New()
-        MyBase.New(HtmlTextWriterTag.Div)
-    End Sub
 
     Protected Overrides Sub RenderContents(ByVal writer As HtmlTextWriter)
         Dim index As Integer = 0

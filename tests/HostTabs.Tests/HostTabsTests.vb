@@ -1,4 +1,6 @@
 Imports System.Collections.Generic
+Imports System.Diagnostics
+Imports System.IO
 Imports System.Net
 Imports System.Net.Http
 Imports System.Text.RegularExpressions
@@ -70,5 +72,26 @@ Public Class HostTabsTests
         Dim html As String = response.Content.ReadAsStringAsync().Result
         Assert.True(Before(html, "<title>", "html, body, #form1", ".rtsSelected .rtsLink { background-color: #45717a", ".RadTabStrip .rtsLevel1 {"), html)
         Assert.Contains("value=""host-42"" name=""NotificationID""", html)
+    End Sub
+
+    <Fact>
+    Public Sub BrowserSizesTheMultiPageWithoutScriptErrors()
+        Dim heights As New List(Of Integer)()
+        For Each windowHeight As Integer In {700, 900}
+            Dim profile As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+            Directory.CreateDirectory(profile)
+            Dim start As New ProcessStartInfo("chromium", "--headless --no-sandbox --disable-gpu --disable-quic --no-first-run --disable-background-networking --disable-component-update --disable-sync" &
+                " --user-data-dir=" & profile & " --virtual-time-budget=5000 --dump-dom --enable-logging=stderr --v=0 --window-size=1200," & windowHeight &
+                " " & SiteFixture.BaseUrl & "/logon.aspx?UserID=alice&ReturnUrl=" & Uri.EscapeDataString(PagePath)) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+            Using browser As Process = Process.Start(start)
+                Dim console As Threading.Tasks.Task(Of String) = browser.StandardError.ReadToEndAsync()
+                Dim dom As String = browser.StandardOutput.ReadToEnd()
+                browser.WaitForExit()
+                Assert.DoesNotContain("Uncaught", console.Result)
+                heights.Add(Integer.Parse(Regex.Match(dom, "<div id=""RadMultiPage1"" style=""[^""]*height: (\d+)px").Groups(1).Value))
+            End Using
+            Directory.Delete(profile, True)
+        Next
+        Assert.Equal(200, heights(1) - heights(0))
     End Sub
 End Class
