@@ -113,8 +113,10 @@ Public Class RadTabStrip
         writer.AddAttribute(HtmlTextWriterAttribute.Class, "rtsLevel rtsLevel1")
         writer.AddStyleAttribute("list-style", "none")
         writer.AddStyleAttribute("margin", "0")
-        writer.AddStyleAttribute("white-space", "nowrap")
-        If ScrollChildren Then writer.AddStyleAttribute("overflow-x", "auto")
+        If ScrollChildren Then
+            writer.AddStyleAttribute("white-space", "nowrap")
+            writer.AddStyleAttribute("overflow-x", "auto")
+        End If
         writer.RenderBeginTag(HtmlTextWriterTag.Ul)
         For index As Integer = 0 To Tabs.Count - 1
             Dim selected As String = If(index = SelectedIndex, " rtsSelected", "")
