@@ -75,9 +75,15 @@ Public MustInherit Class ScriptWebControl
         ScriptManager.GetCurrent(Page).RegisterScriptDescriptors(Me)
     End Sub
 
-    Protected Overridable Function GetScriptDescriptors() As IEnumerable(Of ScriptDescriptor) Implements IScriptControl.GetScriptDescriptors
-        Return {New ScriptControlDescriptor("Telerik.Web.UI." & [GetType]().Name, ClientID)}
+    Protected Function GetScriptDescriptors() As IEnumerable(Of ScriptDescriptor) Implements IScriptControl.GetScriptDescriptors
+        Dim descriptor As New ScriptControlDescriptor("Telerik.Web.UI." & [GetType]().Name, ClientID)
+        AddClientProperties(descriptor)
+        Return {descriptor}
     End Function
+
+    ''' <summary>Adds the properties that the client control is created with.</summary>
+    Protected Overridable Sub AddClientProperties(ByVal descriptor As ScriptControlDescriptor)
+    End Sub
 
     Protected Function GetScriptReferences() As IEnumerable(Of ScriptReference) Implements IScriptControl.GetScriptReferences
         Return {New ScriptReference("Telerik.Web.UI.Controls.js", "Telerik.Web.UI")}
@@ -97,12 +103,10 @@ Public Class RadTabStrip
     Public Property AutoPostBack As Boolean
     Public ReadOnly Property Tabs As New RadTabCollection()
 
-    Protected Overrides Function GetScriptDescriptors() As IEnumerable(Of ScriptDescriptor)
-        Dim descriptor As New ScriptControlDescriptor("Telerik.Web.UI.RadTabStrip", ClientID)
+    Protected Overrides Sub AddClientProperties(ByVal descriptor As ScriptControlDescriptor)
         descriptor.AddProperty("multiPageID", NamingContainer.FindControl(MultiPageID).ClientID)
         descriptor.AddProperty("onClientLoad", OnClientLoad)
-        Return {descriptor}
-    End Function
+    End Sub
 
     Protected Overrides Sub AddAttributesToRender(ByVal writer As HtmlTextWriter)
         CssClass = "RadTabStrip RadTabStrip_" & Skin & " RadTabStripTop_" & Skin
