@@ -216,18 +216,13 @@ Partial Public Class hosts_hosttabs_aspx
     ''' piece before it opens and the piece after it closes.
     ''' </summary>
     Private Sub __RenderRadCodeBlock1(ByVal __w As HtmlTextWriter, ByVal parameterContainer As Control)
-        Dim traceData As Object() = New Object() {__w, "/Passwordstate8/hosts/hosttabs.aspx", 3171, 1388, True}
-        Me.__PageInspector_BeginRenderTracing(traceData)
+        Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/hosts/hosttabs.aspx", 3171, 1388, True})
         Me.WriteUTF8ResourceString(__w, 0, 1388, True)
-        traceData = New Object() {__w}
-        Me.__PageInspector_EndRenderTracing(traceData)
-        traceData = New Object() {__w, "/Passwordstate8/hosts/hosttabs.aspx", 4559, 28, False}
-        Me.__PageInspector_BeginRenderTracing(traceData)
+        Me.__PageInspector_EndRenderTracing(New Object() {__w})
+        Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/hosts/hosttabs.aspx", 4559, 28, False})
         __w.Write(RadMultiPage1.ClientID)
-        traceData = New Object() {__w}
-        Me.__PageInspector_EndRenderTracing(traceData)
-        traceData = New Object() {__w, "/Passwordstate8/hosts/hosttabs.aspx", 4587, 188, True}
-        Me.__PageInspector_BeginRenderTracing(traceData)
+        Me.__PageInspector_EndRenderTracing(New Object() {__w})
+        Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/hosts/hosttabs.aspx", 4587, 188, True})
         ' The fragment opens with a quote and bracket that close the string around RadMultiPage1's
         ' client ID. It sets the multipage height to the measured height minus 46 px, so an 800 px
         ' height gives 754 px. OnClientLoad here must keep the name given to the tab strip's
@@ -239,21 +234,16 @@ Partial Public Class hosts_hosttabs_aspx
             "        " & vbCrLf &
             "    function OnClientLoad() {" & vbCrLf &
             "        tabStrip1 = $find('")
-        traceData = New Object() {__w}
-        Me.__PageInspector_EndRenderTracing(traceData)
-        traceData = New Object() {__w, "/Passwordstate8/hosts/hosttabs.aspx", 4775, 28, False}
-        Me.__PageInspector_BeginRenderTracing(traceData)
+        Me.__PageInspector_EndRenderTracing(New Object() {__w})
+        Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/hosts/hosttabs.aspx", 4775, 28, False})
         __w.Write(RadTabStrip1.ClientID)
-        traceData = New Object() {__w}
-        Me.__PageInspector_EndRenderTracing(traceData)
-        traceData = New Object() {__w, "/Passwordstate8/hosts/hosttabs.aspx", 4803, 1892, True}
-        Me.__PageInspector_BeginRenderTracing(traceData)
+        Me.__PageInspector_EndRenderTracing(New Object() {__w})
+        Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/hosts/hosttabs.aspx", 4803, 1892, True})
         ' The offset 1388 must equal the offset plus length of the first chunk (0 + 1388). The
         ' second chunk then ends at byte 1388 + 1892 = 3280. If either length changes, this offset
         ' and anything after it must shift too.
         Me.WriteUTF8ResourceString(__w, 1388, 1892, True)
-        traceData = New Object() {__w}
-        Me.__PageInspector_EndRenderTracing(traceData)
+        Me.__PageInspector_EndRenderTracing(New Object() {__w})
     End Sub
 
     <DebuggerNonUserCode()>
@@ -425,8 +415,7 @@ Partial Public Class hosts_hosttabs_aspx
         ctrl.ApplyStyleSheetSkin(Me)
         ctrl.ID = "RadTabStrip1"
         ' Renders as "100%", so the strip fills the width of the panel.
-        Dim width As New Unit(100.0R, UnitType.Percentage)
-        ctrl.Width = width
+        ctrl.Width = New Unit(100.0R, UnitType.Percentage)
         ctrl.RenderMode = Telerik.Web.UI.RenderMode.Lightweight
         ' When more tabs are open than fit across the strip, they scroll instead of wrapping onto
         ' a second row.
@@ -508,8 +497,7 @@ Partial Public Class hosts_hosttabs_aspx
         Dim pageView As Telerik.Web.UI.RadPageView
         Dim trailing As LiteralControl
         Dim parser As IParserAccessor
-        Dim width As New Unit(100.0R, UnitType.Percentage)
-        ctrl.Width = width
+        ctrl.Width = New Unit(100.0R, UnitType.Percentage)
         leading = __BuildControl__control22()
         parser = ctrl
         parser.AddParsedSubObject(leading)
@@ -542,10 +530,8 @@ Partial Public Class hosts_hosttabs_aspx
         Dim parser As IParserAccessor
         ' Percentage heights only work if every ancestor also has a height. The outer container,
         ' this panel and the multipage all use 100% for that reason.
-        Dim size As New Unit(100.0R, UnitType.Percentage)
-        ctrl.Width = size
-        size = New Unit(100.0R, UnitType.Percentage)
-        ctrl.Height = size
+        ctrl.Width = New Unit(100.0R, UnitType.Percentage)
+        ctrl.Height = New Unit(100.0R, UnitType.Percentage)
         ctrl.CssClass = "mainPanel"
         opening = __BuildControl__control18()
         parser = ctrl
